@@ -12,7 +12,7 @@ Partial Public Class Form1
         Lb_com1.Text = 0                                  '現在のCOM数
         Lb_com2.Text = 0                                  '判定用COM数
         Lb_com3.Text = 0                                  '選択中のCOM
-        Bt_COM.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\images\off2.gif")
+        Bt_COM.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/images/off2.gif")
         Tx_COM.Text = "停　止"
         Tx_COM.ForeColor = System.Drawing.Color.Red
         Lb_Henkan.Text = ""                               '変換後１
@@ -129,7 +129,7 @@ Partial Public Class Form1
                     'パリティ ない
                     SerialPort1.Parity = System.IO.Ports.Parity.None
                     'ON画像
-                    Bt_COM.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\images\on2.gif")
+                    Bt_COM.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/images/on2.gif")
                     ' The ON image is set before Open so the Catch can put back the stopped state
                     ' if Open fails. Timer2 starts only after a successful Open.
                     Try
@@ -146,7 +146,7 @@ Partial Public Class Form1
 
                     Catch ex As Exception
                         MessageBox.Show(ex.Message, "エラー")
-                        Bt_COM.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\images\off2.gif")
+                        Bt_COM.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/images/off2.gif")
                         Tx_COM.Text = "停　止"
                         Tx_COM.ForeColor = System.Drawing.Color.Red
                     End Try
@@ -154,7 +154,7 @@ Partial Public Class Form1
                     'ポート使用中の場合
                     If SerialPort1.IsOpen = True Then
                         'OFF画像
-                        Bt_COM.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\images\off2.gif")
+                        Bt_COM.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/images/off2.gif")
                         Tx_COM.Text = "停　止"
                         Tx_COM.ForeColor = System.Drawing.Color.Red
                         Try

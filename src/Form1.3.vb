@@ -123,14 +123,15 @@ Partial Public Class Form1
     Private Sub ファイル名表示()
         ListFile.Items.Clear()
         ListFile2.Items.Clear()
-        ' The loaders open "data\" plus the list text, so the items must display the bare file
-        ' name. Windows paths are case-insensitive, so Data and data are the same folder, relative
-        ' to the current directory.
-        Dim di As New System.IO.DirectoryInfo("Data")
+        ' The loaders open "data/" plus the list text, so the items display the bare file name
+        ' (DisplayMember), on Mono too. data is relative to the current directory.
+        Dim di As New System.IO.DirectoryInfo("data")
         Dim files As System.IO.FileInfo() = di.GetFiles()
+        Me.ListFile.DisplayMember = "Name"
         Me.ListFile.Items.AddRange(files)
-        Dim di2 As New System.IO.DirectoryInfo("Data")
+        Dim di2 As New System.IO.DirectoryInfo("data")
         Dim files2 As System.IO.FileInfo() = di2.GetFiles()
+        Me.ListFile2.DisplayMember = "Name"
         Me.ListFile2.Items.AddRange(files2)
     End Sub
 
@@ -139,7 +140,7 @@ Partial Public Class Form1
         Dim XZ As String
 
         XS = FileName.Text
-        XZ = "data\" & XS
+        XZ = "data/" & XS
 
         ' The first pass only counts rows and fields; the array is sized from it.
         Dim parser As New FileIO.TextFieldParser(XZ, System.Text.Encoding.GetEncoding("Shift_JIS"))
@@ -217,7 +218,7 @@ Partial Public Class Form1
         Dim XZ As String
 
         XS = FileName.Text
-        XZ = "data\" & XS
+        XZ = "data/" & XS
 
         Dim parser As New FileIO.TextFieldParser(XZ, System.Text.Encoding.GetEncoding("Shift_JIS"))
         parser.SetDelimiters(",")

@@ -225,9 +225,9 @@ Partial Public Class Form1
         If n1 = 10 Then
             Timer2.Enabled = False
             T2C1.Text = "0"
-            ' Image.FromFile throws if images\off2.gif is missing under the startup folder. This
+            ' Image.FromFile throws if images/off2.gif is missing under the startup folder. This
             ' runs before the Try, so the port would stay open.
-            Bt_COM.Image = System.Drawing.Image.FromFile(System.Windows.Forms.Application.StartupPath & "\images\off2.gif")
+            Bt_COM.Image = System.Drawing.Image.FromFile(System.Windows.Forms.Application.StartupPath & "/images/off2.gif")
             Tx_COM.Text = "停　止"
             Tx_COM.ForeColor = Color.Red
             Try
@@ -259,7 +259,7 @@ Partial Public Class Form1
         ' AppendText creates an empty file or leaves an existing one untouched. The relative
         ' "data" folder resolves against the current directory, not StartupPath, and must already
         ' exist.
-        Dim w1 As StreamWriter = File.AppendText("data" & "\" & fname & ".csv")
+        Dim w1 As StreamWriter = File.AppendText("data" & "/" & fname & ".csv")
         'ファイルを閉じる
         w1.Close()
         'ファイル名表示
@@ -280,7 +280,7 @@ Partial Public Class Form1
             ' nothing when the file is absent.
             fn1 = FileName.Text
             'ファイル削除
-            File.Delete("data" & "\" & fn1)
+            File.Delete("data" & "/" & fn1)
             '表示クリア
             ListData.Items.Clear()
             'ファイル名表示
@@ -330,7 +330,7 @@ Partial Public Class Form1
         ' FileName.Text is set by both ListFile and ListFile2 navigation. The row goes to
         ' whichever file was chosen last.
         fn1 = FileName.Text
-        pass1 = "data\" & fn1
+        pass1 = "data/" & fn1
 
         'エンコーディング（"Shift_JIS"でなくてもよい）
         enc1 = System.Text.Encoding.GetEncoding( _
@@ -370,7 +370,7 @@ Partial Public Class Form1
             Exit Sub
         Else
             dname1 = FileName.Text
-            dpass1 = "data\" & dname1
+            dpass1 = "data/" & dname1
             'ファイル削除
             File.Delete(dpass1)
 
@@ -418,8 +418,8 @@ Partial Public Class Form1
     Private Sub パス()
         password.Text = ""
         Dim fpass9 As String
-        fpass9 = "password\password.txt"
-        ' Read relative to the current directory. ReadAllText throws if password\password.txt is
+        fpass9 = "password/password.txt"
+        ' Read relative to the current directory. ReadAllText throws if password/password.txt is
         ' missing, and the whole file, line breaks included, goes into password.Text.
         password.Text = System.IO.File.ReadAllText(fpass9, System.Text.Encoding.GetEncoding("Shift-JIS"))
     End Sub
