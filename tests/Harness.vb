@@ -13,8 +13,10 @@ Imports System.Threading
 ''' </summary>
 Module Harness
     Public ReadOnly ShiftJis As Encoding = Encoding.GetEncoding("Shift_JIS")
+    Private ReadOnly Captions As New List(Of String)
 
-    Function Start() As Form1
+    ''' <summary>Shows Form1 in a new folder; rows, if given, go into data/test.csv first.</summary>
+    Function Start(ParamArray rows As String()) As Form1
         Dim folder As String = Path.Combine(Path.GetTempPath(), "form1-tests", Guid.NewGuid().ToString("N"))
         For Each shipped As String In {"data", "password"}
             Directory.CreateDirectory(Path.Combine(folder, shipped))
@@ -22,8 +24,12 @@ Module Harness
                 File.Copy(f, Path.Combine(folder, shipped, Path.GetFileName(f)))
             Next
         Next
+        If rows.Length > 0 Then File.WriteAllLines(Path.Combine(folder, "data", "test.csv"), rows, ShiftJis)
         Directory.SetCurrentDirectory(folder)
         Dim form As New Form1
+        Dim closer As New System.Windows.Forms.Timer With {.Interval = 50, .Enabled = True}
+        AddHandler closer.Tick, AddressOf CloseMessageBoxes
+        AddHandler form.Disposed, Sub() closer.Dispose()
         form.Show()
         Pump(50)
         Return form
@@ -50,26 +56,23 @@ Module Harness
             .Invoke(list, New Object() {New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)})
     End Sub
 
-    ''' <summary>Runs action, closes the modal message box that it opens and returns its caption.</summary>
-    Function Dismiss(ByVal action As Action) As String
-        Dim caption As String = Nothing
-        Using closer As New System.Windows.Forms.Timer With {.Interval = 50}
-            AddHandler closer.Tick,
-                Sub()
-                    For Each box As Form In Application.OpenForms
-                        If box.Modal Then
-                            caption = box.Text
-                            box.Close()
-                            closer.Stop()
-                            Exit For
-                        End If
-                    Next
-                End Sub
-            closer.Start()
-            action()
-        End Using
-        Return caption
+    ''' <summary>Runs action and returns the captions of the message boxes that it opened.</summary>
+    Function BoxesShownBy(ByVal action As Action) As String
+        Captions.Clear()
+        action()
+        Return String.Join("|", Captions)
     End Function
+
+    ''' <summary>Closes each modal message box once it opens, as a user would, and keeps its caption.</summary>
+    Private Sub CloseMessageBoxes(ByVal sender As Object, ByVal e As EventArgs)
+        For Each box As Form In Application.OpenForms
+            If box.Modal Then
+                Captions.Add(box.Text)
+                box.Close()
+                Exit For
+            End If
+        Next
+    End Sub
 
     ''' <summary>
     ''' A socat pseudo-terminal pair: the program's end is linked at ProgramEnd, and the test plays

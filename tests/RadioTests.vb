@@ -17,7 +17,7 @@ Public Class RadioTests
     <Fact>
     Sub ConnectIsRefusedWithoutTheRegistrationPassword()
         Using form As Form1 = Start()
-            Assert.Equal("パスワード不一致", Dismiss(Sub() form.Bt_COM.PerformClick()))
+            Assert.Equal("パスワード不一致", BoxesShownBy(Sub() form.Bt_COM.PerformClick()))
             Assert.False(form.SerialPort1.IsOpen)
         End Using
     End Sub
@@ -27,7 +27,7 @@ Public Class RadioTests
         Using form As Form1 = Start(), cable As New Cable()
             cable.Connect(form)
             form.Timer2.Enabled = True
-            Assert.Equal("接続エラー", Dismiss(Sub() WaitUntil(Function() Not form.SerialPort1.IsOpen)))
+            Assert.Equal("接続エラー", BoxesShownBy(Sub() WaitUntil(Function() Not form.SerialPort1.IsOpen)))
             Assert.False(form.Timer2.Enabled)
         End Using
     End Sub
