@@ -123,6 +123,7 @@ Module Harness
             Radio.Close()
             socat.Kill()
             socat.WaitForExit()
+            File.Delete(ProgramEnd)            ' a killed socat leaves its links behind
         End Sub
     End Class
 End Module
