@@ -1,5 +1,3 @@
-Imports System.IO
-
 ''' <summary>
 ''' The radio jobs over a socat cable. The registration check stays in force, so each test opens
 ''' the program's port itself (the state that a passed check leaves) and plays the radio.
