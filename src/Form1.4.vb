@@ -338,10 +338,8 @@ Partial Public Class Form1
         '追記モードで開く
         Dim sw1 As New System.IO.StreamWriter( _
                     pass1, True, enc1)
-        ' This WriteLine overload takes wd1 as a composite format string, with True and enc1 as
-        ' its arguments. A name containing { or } throws FormatException, and {0} is written as
-        ' True. Inside this method sw1 is the local writer, which hides the sw1 button.
-        sw1.WriteLine(wd1, True, enc1)
+        ' Inside this method sw1 is the local writer, which hides the sw1 button.
+        sw1.WriteLine(wd1)
         '閉じる
         sw1.Close()
 
@@ -386,9 +384,7 @@ Partial Public Class Form1
                 Else
                     wdlis1 = ""
                     wdlis1 = DSP1(wdx, 0) & "," & DSP1(wdx, 1) & "," & DSP1(wdx, 2)
-                    ' Same format-string overload as in Bt_name2: a brace in a stored name throws
-                    ' here, after the file has already been deleted.
-                    swx1.WriteLine(wdlis1, True, denc1)
+                    swx1.WriteLine(wdlis1)
                 End If
             Next
 

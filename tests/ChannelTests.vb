@@ -41,24 +41,25 @@ Public Class ChannelTests
             form.TabControl2.SelectedTab = form.TabPage4      ' the 登録 tab
             form.Tx_name2a.Text = "145"
             form.Tx_name2b.Text = "5"
-            form.Tx_name2c.Text = "テスト"
+            form.Tx_name2c.Text = "テスト {1}"
             Assert.Equal("エラー", BoxesShownBy(Sub() form.Bt_name2.PerformClick()))
             ClickItem(form.ListFile, Names(form.ListFile).IndexOf("test.csv"))
             form.Bt_name2.PerformClick()
-            Assert.Equal(rows.Concat({"0145,500,テスト"}), File.ReadAllLines("data/test.csv", ShiftJis))
-            Assert.Equal("[0145.5000MHz]　テスト", form.ListData.Items(3))
-            Assert.Equal("[0145.5000MHz]　テスト", form.ListData2.Items(3))
+            Assert.Equal(rows.Concat({"0145,500,テスト {1}"}), File.ReadAllLines("data/test.csv", ShiftJis))
+            Assert.Equal("[0145.5000MHz]　テスト {1}", form.ListData.Items(3))
+            Assert.Equal("[0145.5000MHz]　テスト {1}", form.ListData2.Items(3))
         End Using
     End Sub
 
     <Fact>
     Sub DeleteRowKeepsTheOthersInOrder()
-        Using form As Form1 = Start(rows)
+        Dim braced As String() = {rows(0), rows(1), "1200,2500,C {1}"}
+        Using form As Form1 = Start(braced)
             form.TabControl2.SelectedTab = form.TabPage4      ' the 登録 tab
             ClickItem(form.ListFile, Names(form.ListFile).IndexOf("test.csv"))
             ClickItem(form.ListData, 1)
             form.Bt_name2D.PerformClick()
-            Assert.Equal({rows(0), rows(2)}, File.ReadAllLines("data/test.csv", ShiftJis))
+            Assert.Equal({braced(0), braced(2)}, File.ReadAllLines("data/test.csv", ShiftJis))
             Assert.Equal(2, form.ListData.Items.Count)
         End Using
     End Sub
