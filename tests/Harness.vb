@@ -9,7 +9,8 @@ Imports System.Threading
 
 ''' <summary>
 ''' Drives Form1 in-process as the program joins it. Each test runs in a folder of its own, made
-''' the current directory, holding copies of the shipped data/ and password/ folders.
+''' the current directory, holding the shipped data/sample.csv and an empty password/password.txt,
+''' whatever src/data and src/password hold after the program has been used from src/.
 ''' </summary>
 Module Harness
     Public ReadOnly ShiftJis As Encoding = Encoding.GetEncoding("Shift_JIS")
@@ -18,12 +19,10 @@ Module Harness
     ''' <summary>Shows Form1 in a new folder; rows, if given, go into data/test.csv first.</summary>
     Function Start(ParamArray rows As String()) As Form1
         Dim folder As String = Path.Combine(Path.GetTempPath(), "form1-tests", Guid.NewGuid().ToString("N"))
-        For Each shipped As String In {"data", "password"}
-            Directory.CreateDirectory(Path.Combine(folder, shipped))
-            For Each f As String In Directory.GetFiles(Path.Combine(Application.StartupPath, shipped))
-                File.Copy(f, Path.Combine(folder, shipped, Path.GetFileName(f)))
-            Next
-        Next
+        Directory.CreateDirectory(Path.Combine(folder, "data"))
+        File.Copy(Path.Combine(Application.StartupPath, "data", "sample.csv"), Path.Combine(folder, "data", "sample.csv"))
+        Directory.CreateDirectory(Path.Combine(folder, "password"))
+        File.WriteAllText(Path.Combine(folder, "password", "password.txt"), "")
         If rows.Length > 0 Then File.WriteAllLines(Path.Combine(folder, "data", "test.csv"), rows, ShiftJis)
         Directory.SetCurrentDirectory(folder)
         Dim form As New Form1
