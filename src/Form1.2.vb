@@ -241,9 +241,9 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' This runs on a serial worker thread, so each byte goes to Rx_Main through Me.Invoke on the
-    ''' UI thread. There is one call per byte, in arrival order, and Invoke waits for Rx_Main to
-    ''' return before the next byte is passed.
+    ''' This runs on a serial worker thread, so each byte goes to Rx_Main through Me.BeginInvoke on
+    ''' the UI thread. There is one call per byte, in arrival order. BeginInvoke does not wait for
+    ''' Rx_Main, so a Close on the UI thread, which waits for this handler, cannot wait forever.
     ''' </summary>
     Private Sub SerialPort1_DataReceived(ByVal sender As Object, ByVal e As System.IO.Ports.SerialDataReceivedEventArgs) Handles SerialPort1.DataReceived
         Dim rxDelegate As MyDelegate = New MyDelegate(AddressOf Rx_Main)
@@ -256,7 +256,7 @@ Partial Public Class Form1
 
             Dim i As Integer
             For i = 0 To tmpVal.Length - 1                                      '受け取ったデータの数だけループ
-                Me.Invoke(rxDelegate, New Object() {tmpVal(i)})
+                Me.BeginInvoke(rxDelegate, New Object() {tmpVal(i)})
             Next
 
         Catch ex As Exception

@@ -1,7 +1,8 @@
 ' Stand-in for System.IO.Ports.SerialPort, compiled only where the build is not on Windows: Mono's
 ' own class cannot open a pseudo-terminal and never raises DataReceived. It opens PortName as a
 ' device file; a background thread reads what arrives into a buffer and raises DataReceived from
-' that thread, as the framework does. Only the members that Form1 uses are here.
+' that thread, as the framework does, and Close waits for a running handler to return, as the
+' framework's does. Only the members that Form1 uses are here.
 Imports System.ComponentModel
 Imports System.IO
 Imports System.Threading
@@ -20,6 +21,7 @@ Namespace Global.System.IO.Ports
         Private device As FileStream
         Private incoming As FileStream
         Private ReadOnly received As New Queue(Of Byte)
+        Private ReadOnly raising As New Object
 
         Public Sub New(ByVal container As IContainer)
             container.Add(Me)
@@ -40,12 +42,14 @@ Namespace Global.System.IO.Ports
         End Sub
 
         Public Sub Close()
-            If device IsNot Nothing Then
-                device.Close()
-                incoming.Close()
-            End If
-            device = Nothing
-            incoming = Nothing
+            SyncLock raising
+                If device IsNot Nothing Then
+                    device.Close()
+                    incoming.Close()
+                End If
+                device = Nothing
+                incoming = Nothing
+            End SyncLock
         End Sub
 
         Public Sub Write(ByVal buffer As Byte(), ByVal offset As Integer, ByVal count As Integer)
@@ -85,7 +89,9 @@ Namespace Global.System.IO.Ports
                             received.Enqueue(chunk(i))
                         Next
                     End SyncLock
-                    RaiseEvent DataReceived(Me, Nothing)
+                    SyncLock raising
+                        RaiseEvent DataReceived(Me, Nothing)
+                    End SyncLock
                 Loop
             Catch ex As IOException
             Catch ex As ObjectDisposedException

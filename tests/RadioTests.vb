@@ -31,6 +31,22 @@ Public Class RadioTests
     End Sub
 
     <Fact>
+    Sub ClosingThePortWhileBytesArriveDoesNotWaitForTheScreen()
+        Using form As Form1 = Start(), cable As New Cable()
+            cable.Connect(form)
+            cable.Reply("FEFEE07E0300")
+            Threading.Thread.Sleep(300)          ' the bytes arrive while the screen is busy
+            ' The screen waits for Close, as it does when Bt_COM or Timer2 closes the port.
+            Dim closing As New Threading.Thread(Sub() form.SerialPort1.Close())
+            closing.Start()
+            Dim closed As Boolean = closing.Join(2000)
+            Pump(100)
+            closing.Join()
+            Assert.True(closed)
+        End Using
+    End Sub
+
+    <Fact>
     Sub RepliesShowFrequencyModeAndVolume()
         Using form As Form1 = Start(), cable As New Cable()
             cable.Connect(form)
