@@ -103,9 +103,10 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub ListBox1_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ListBox1.MouseClick
+    Private Sub ListBox1_MouseClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListBox1.MouseClick, ListBox1.SelectedIndexChanged
 
-        ' Lb_com3 keeps the chosen port name, and Bt_COM_Click opens the port under that name.
+        ' Lb_com3 keeps the port name chosen by mouse or keyboard, and Bt_COM_Click opens the port
+        ' under that name.
         Lb_com3.Text = ListBox1.Text
 
     End Sub
@@ -205,7 +206,7 @@ Partial Public Class Form1
             Dim count As Integer = arr.Length
             SerialPort1.Write(arr, offset, count)
         Catch err As Exception
-
+            MessageBox.Show(err.Message, "エラー")
         End Try
     End Sub
 
@@ -236,7 +237,7 @@ Partial Public Class Form1
             Dim count As Integer = arr.Length
             SerialPort1.Write(arr, offset, count)
         Catch err As Exception
-
+            MessageBox.Show(err.Message, "エラー")
         End Try
     End Sub
 

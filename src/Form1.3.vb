@@ -144,69 +144,72 @@ Partial Public Class Form1
 
         ' The first pass only counts rows and fields; the array is sized from it.
         Dim parser As New FileIO.TextFieldParser(XZ, System.Text.Encoding.GetEncoding("Shift_JIS"))
-        parser.SetDelimiters(",")
-        Dim fields As String()
-        Dim GyouS As Integer = 0
-        Dim GyouN As Integer = 0
+        Try
+            parser.SetDelimiters(",")
+            Dim fields As String()
+            Dim GyouS As Integer = 0
+            Dim GyouN As Integer = 0
 
-        While Not parser.EndOfData
-            fields = parser.ReadFields
+            While Not parser.EndOfData
+                fields = parser.ReadFields
 
-            ' GyouN ends as the last row's field count, so every row needs at least that many
-            ' fields, and at least three.
-            GyouN = fields.Length
-            GyouS = GyouS + 1
-        End While
-        parser.Close()
-        ' The count becomes an upper bound for ReDim, so 10 rows give DSP1(9, GyouN). An empty
-        ' file gives bounds of -1 and an empty table.
-        GyouS = GyouS - 1
-        ' Shows the last row index, which is one less than the row count.
-        Lb_DataCount.Text = CStr(GyouS)
-        GyouN = GyouN - 1
+                ' GyouN ends as the last row's field count, so every row needs at least that many
+                ' fields, and at least three.
+                GyouN = fields.Length
+                GyouS = GyouS + 1
+            End While
+            parser.Close()
+            ' The count becomes an upper bound for ReDim, so 10 rows give DSP1(9, GyouN). An empty
+            ' file gives bounds of -1 and an empty table.
+            GyouS = GyouS - 1
+            ' Shows the last row index, which is one less than the row count.
+            Lb_DataCount.Text = CStr(GyouS)
+            GyouN = GyouN - 1
 
-        '配列　DSP(0～,0～)として定義。
-        ReDim DSP1(GyouS, GyouN)
+            '配列　DSP(0～,0～)として定義。
+            ReDim DSP1(GyouS, GyouN)
 
-        GyouS = 0
+            GyouS = 0
 
-        ' The first parser is closed at end of data, so a new one reads from the top.
-        parser = New FileIO.TextFieldParser(XZ, System.Text.Encoding.GetEncoding("Shift_JIS"))
-        parser.SetDelimiters(",")
-        Dim Tdata As String
+            ' The first parser is closed at end of data, so a new one reads from the top.
+            parser = New FileIO.TextFieldParser(XZ, System.Text.Encoding.GetEncoding("Shift_JIS"))
+            parser.SetDelimiters(",")
+            Dim Tdata As String
 
-        While Not parser.EndOfData
-            fields = parser.ReadFields
-            Dim i As Integer
+            While Not parser.EndOfData
+                fields = parser.ReadFields
+                Dim i As Integer
 
-            For i = 0 To GyouN
-                If i = 0 Then
-                    ' Whole MHz is padded on the left and the fraction on the right, so "145,5"
-                    ' becomes 0145 and 5000, listed as [0145.5000MHz]. Longer values are kept as
-                    ' they are.
-                    fields(i) = fields(i).PadLeft(4, "0"c)
-                    DSP1(GyouS, i) = fields(i)
+                For i = 0 To GyouN
+                    If i = 0 Then
+                        ' Whole MHz is padded on the left and the fraction on the right, so "145,5"
+                        ' becomes 0145 and 5000, listed as [0145.5000MHz]. Longer values are kept as
+                        ' they are.
+                        fields(i) = fields(i).PadLeft(4, "0"c)
+                        DSP1(GyouS, i) = fields(i)
 
-                ElseIf i = 1 Then
+                    ElseIf i = 1 Then
 
-                    fields(i) = fields(i).PadRight(4, "0"c)
-                    DSP1(GyouS, i) = fields(i)
+                        fields(i) = fields(i).PadRight(4, "0"c)
+                        DSP1(GyouS, i) = fields(i)
 
-                ElseIf i = 2 Then
+                    ElseIf i = 2 Then
 
-                    DSP1(GyouS, i) = fields(i)
-                End If
+                        DSP1(GyouS, i) = fields(i)
+                    End If
 
-            Next
+                Next
 
-            Tdata = "[" & DSP1(GyouS, 0) & "." & DSP1(GyouS, 1) & "MHz]　" & DSP1(GyouS, 2)
+                Tdata = "[" & DSP1(GyouS, 0) & "." & DSP1(GyouS, 1) & "MHz]　" & DSP1(GyouS, 2)
 
-            ' Rows are added in file order, so a ListData index refers to the same row in DSP1.
-            ListData.Items.Add(Tdata)
+                ' Rows are added in file order, so a ListData index refers to the same row in DSP1.
+                ListData.Items.Add(Tdata)
 
-            GyouS = GyouS + 1
-        End While
-        parser.Close()
+                GyouS = GyouS + 1
+            End While
+        Finally
+            parser.Close()
+        End Try
 
     End Sub
 
@@ -221,58 +224,61 @@ Partial Public Class Form1
         XZ = "data/" & XS
 
         Dim parser As New FileIO.TextFieldParser(XZ, System.Text.Encoding.GetEncoding("Shift_JIS"))
-        parser.SetDelimiters(",")
-        Dim fields As String()
-        Dim GyouS As Integer = 0
-        Dim GyouN As Integer = 0
+        Try
+            parser.SetDelimiters(",")
+            Dim fields As String()
+            Dim GyouS As Integer = 0
+            Dim GyouN As Integer = 0
 
-        While Not parser.EndOfData
-            fields = parser.ReadFields
+            While Not parser.EndOfData
+                fields = parser.ReadFields
 
-            GyouN = fields.Length
-            GyouS = GyouS + 1
-        End While
-        parser.Close()
-        GyouS = GyouS - 1
-        Lb_DataCount2.Text = CStr(GyouS)
-        GyouN = GyouN - 1
+                GyouN = fields.Length
+                GyouS = GyouS + 1
+            End While
+            parser.Close()
+            GyouS = GyouS - 1
+            Lb_DataCount2.Text = CStr(GyouS)
+            GyouN = GyouN - 1
 
-        '配列　DSP(0～,0～)として定義。
-        ReDim DSP2(GyouS, GyouN)
+            '配列　DSP(0～,0～)として定義。
+            ReDim DSP2(GyouS, GyouN)
 
-        GyouS = 0
+            GyouS = 0
 
-        parser = New FileIO.TextFieldParser(XZ, System.Text.Encoding.GetEncoding("Shift_JIS"))
-        parser.SetDelimiters(",")
-        Dim Tdata As String
+            parser = New FileIO.TextFieldParser(XZ, System.Text.Encoding.GetEncoding("Shift_JIS"))
+            parser.SetDelimiters(",")
+            Dim Tdata As String
 
-        While Not parser.EndOfData
-            fields = parser.ReadFields
-            Dim i As Integer
+            While Not parser.EndOfData
+                fields = parser.ReadFields
+                Dim i As Integer
 
-            For i = 0 To GyouN
-                If i = 0 Then
-                    fields(i) = fields(i).PadLeft(4, "0"c)
-                    DSP2(GyouS, i) = fields(i)
+                For i = 0 To GyouN
+                    If i = 0 Then
+                        fields(i) = fields(i).PadLeft(4, "0"c)
+                        DSP2(GyouS, i) = fields(i)
 
-                ElseIf i = 1 Then
+                    ElseIf i = 1 Then
 
-                    fields(i) = fields(i).PadRight(4, "0"c)
-                    DSP2(GyouS, i) = fields(i)
+                        fields(i) = fields(i).PadRight(4, "0"c)
+                        DSP2(GyouS, i) = fields(i)
 
-                ElseIf i = 2 Then
+                    ElseIf i = 2 Then
 
-                    DSP2(GyouS, i) = fields(i)
-                End If
+                        DSP2(GyouS, i) = fields(i)
+                    End If
 
-            Next
+                Next
 
-            Tdata = "[" & DSP2(GyouS, 0) & "." & DSP2(GyouS, 1) & "MHz]　" & DSP2(GyouS, 2)
-            ListData2.Items.Add(Tdata)
+                Tdata = "[" & DSP2(GyouS, 0) & "." & DSP2(GyouS, 1) & "MHz]　" & DSP2(GyouS, 2)
+                ListData2.Items.Add(Tdata)
 
-            GyouS = GyouS + 1
-        End While
-        parser.Close()
+                GyouS = GyouS + 1
+            End While
+        Finally
+            parser.Close()
+        End Try
     End Sub
     Private Sub ListFile_MouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ListFile.MouseClick
 

@@ -339,9 +339,12 @@ Partial Public Class Form1
         Dim sw1 As New System.IO.StreamWriter( _
                     pass1, True, enc1)
         ' Inside this method sw1 is the local writer, which hides the sw1 button.
-        sw1.WriteLine(wd1)
-        '閉じる
-        sw1.Close()
+        Try
+            sw1.WriteLine(wd1)
+        Finally
+            '閉じる
+            sw1.Close()
+        End Try
 
         '表示クリア
         ListData.Items.Clear()
@@ -379,17 +382,19 @@ Partial Public Class Form1
 
             ' DSP1 must hold one row per ListData item, in the same order, because da1 comes from
             ' ListData and the text from DSP1. Row dw2 is skipped.
-            For wdx = 0 To da1 - 1
-                If wdx = dw2 Then
-                Else
-                    wdlis1 = ""
-                    wdlis1 = DSP1(wdx, 0) & "," & DSP1(wdx, 1) & "," & DSP1(wdx, 2)
-                    swx1.WriteLine(wdlis1)
-                End If
-            Next
-
-            '閉じる
-            swx1.Close()
+            Try
+                For wdx = 0 To da1 - 1
+                    If wdx = dw2 Then
+                    Else
+                        wdlis1 = ""
+                        wdlis1 = DSP1(wdx, 0) & "," & DSP1(wdx, 1) & "," & DSP1(wdx, 2)
+                        swx1.WriteLine(wdlis1)
+                    End If
+                Next
+            Finally
+                '閉じる
+                swx1.Close()
+            End Try
 
             '表示クリア
             ListData.Items.Clear()
@@ -773,8 +778,8 @@ Partial Public Class Form1
         OneTime3()
     End Sub
     ''' <summary>
-    ''' The Catch swallows every exception, including a failed send. Tx_P03 changes only when every
-    ''' step before it succeeded.
+    ''' The Catch swallows every exception that reaches it. A failed write is shown by the send
+    ''' itself and does not reach it, so Tx_P03 changes then too.
     ''' </summary>
     Private Sub OneTime1()
         Try

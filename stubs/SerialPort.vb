@@ -53,6 +53,7 @@ Namespace Global.System.IO.Ports
         End Sub
 
         Public Sub Write(ByVal buffer As Byte(), ByVal offset As Integer, ByVal count As Integer)
+            If device Is Nothing Then Throw New InvalidOperationException("The port is closed.")
             device.Write(buffer, offset, count)
             device.Flush()
         End Sub
