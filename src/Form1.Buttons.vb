@@ -290,7 +290,7 @@ Partial Public Class Form1
 
 #End Region
 
-#Region " CrosshairsForm を最前面に表示 "
+#Region " フォームを最前面に表示 "
 
     Private Sub ChBox1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChBox1.CheckedChanged
         If ChBox1.Checked = True Then
@@ -314,7 +314,7 @@ Partial Public Class Form1
 
         Dim wd1 As String
         Dim fn1 As String
-        Dim pass1 As String
+        Dim path1 As String
         Dim enc1 As System.Text.Encoding
         '右詰にする
         Dim wf1 As String
@@ -330,14 +330,14 @@ Partial Public Class Form1
         ' FileName.Text is set by both ListFile and ListFile2 navigation. The row goes to
         ' whichever file was chosen last.
         fn1 = FileName.Text
-        pass1 = "data/" & fn1
+        path1 = "data/" & fn1
 
         'エンコーディング（"Shift_JIS"でなくてもよい）
         enc1 = System.Text.Encoding.GetEncoding( _
             "Shift_JIS")
         '追記モードで開く
         Dim sw1 As New System.IO.StreamWriter( _
-                    pass1, True, enc1)
+                    path1, True, enc1)
         ' Inside this method sw1 is the local writer, which hides the sw1 button.
         Try
             sw1.WriteLine(wd1)
@@ -360,7 +360,7 @@ Partial Public Class Form1
         dw2 = ListData.SelectedIndex
         Dim da1 As Integer
         da1 = ListData.Items.Count
-        Dim dpass1 As String
+        Dim dpath1 As String
         Dim dname1 As String
         Dim denc1 As System.Text.Encoding
         Dim swx1 As System.IO.StreamWriter
@@ -371,14 +371,14 @@ Partial Public Class Form1
             Exit Sub
         Else
             dname1 = FileName.Text
-            dpass1 = "data/" & dname1
+            dpath1 = "data/" & dname1
             'ファイル削除
-            File.Delete(dpass1)
+            File.Delete(dpath1)
 
             denc1 = System.Text.Encoding.GetEncoding("Shift_JIS")
             ' Append mode on the just-deleted path creates a new file. Removing the only row
             ' leaves an empty file rather than no file.
-            swx1 = New System.IO.StreamWriter(dpass1, True, denc1)
+            swx1 = New System.IO.StreamWriter(dpath1, True, denc1)
 
             ' DSP1 must hold one row per ListData item, in the same order, because da1 comes from
             ' ListData and the text from DSP1. Row dw2 is skipped.
@@ -768,13 +768,13 @@ Partial Public Class Form1
 
 #Region " ONEタッチ "
 
-    Private Sub op1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles op1.Click
+    Private Sub op1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles op1.Click
         OneTime1()
     End Sub
-    Private Sub op2_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles op2.Click
+    Private Sub op2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles op2.Click
         OneTime2()
     End Sub
-    Private Sub op3_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles op3.Click
+    Private Sub op3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles op3.Click
         OneTime3()
     End Sub
     ''' <summary>

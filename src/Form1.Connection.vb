@@ -74,7 +74,7 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         'RS-232C
-        Dim Str(30) As String
+        Dim PortNames(30) As String
         'COMポート
         Dim count As Integer = 0
         Dim I1 As Integer = 0
@@ -83,7 +83,7 @@ Partial Public Class Form1
         For Each strCOMName As String In My.Computer.Ports.SerialPortNames
             'ラベルに、定数によって得られるCOMの数を入れる
             Lb_com2.Text = strCOMName
-            Str(count) = Lb_com2.Text
+            PortNames(count) = Lb_com2.Text
             count = count + 1
         Next strCOMName
         Lb_com1.Text = count
@@ -97,7 +97,7 @@ Partial Public Class Form1
             Else
                 ListBox1.Items.Clear()
                 For P = 0 To count - 1            'ListBoxにSETする(ここでのcount-1はシステムでの配列の数を定義している)
-                    ListBox1.Items.Add(Str(P))
+                    ListBox1.Items.Add(PortNames(P))
                 Next P
             End If
         End If
@@ -273,24 +273,25 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub 周波数表示()
 
-        Dim Val(9) As String
-        Val(0) = Data2.Text.Substring(9, 1)
-        Val(1) = Data2.Text.Substring(8, 1)
-        Val(2) = Data2.Text.Substring(7, 1)
-        Val(3) = Data2.Text.Substring(6, 1)
-        Val(4) = Data2.Text.Substring(5, 1)
-        Val(5) = Data2.Text.Substring(4, 1)
-        Val(6) = Data2.Text.Substring(3, 1)
-        Val(7) = Data2.Text.Substring(2, 1)
-        Val(8) = Data2.Text.Substring(1, 1)
-        Val(9) = Data2.Text.Substring(0, 1)
+        Dim Digit(9) As String
+        Digit(0) = Data2.Text.Substring(9, 1)
+        Digit(1) = Data2.Text.Substring(8, 1)
+        Digit(2) = Data2.Text.Substring(7, 1)
+        Digit(3) = Data2.Text.Substring(6, 1)
+        Digit(4) = Data2.Text.Substring(5, 1)
+        Digit(5) = Data2.Text.Substring(4, 1)
+        Digit(6) = Data2.Text.Substring(3, 1)
+        Digit(7) = Data2.Text.Substring(2, 1)
+        Digit(8) = Data2.Text.Substring(1, 1)
+        Digit(9) = Data2.Text.Substring(0, 1)
 
-        ' Example: Data2.Text "0050234514" gives Val(1) "1" and shows "1445.235 MHz". When Val(1)
-        ' is not "1", that digit is dropped and one more decimal digit, Val(6), is shown instead.
-        If Val(1) = "1" Then
-            End2.Text = Val(1) & Val(0) & Val(3) & Val(2) & "." & Val(5) & Val(4) & Val(7) & " MHz"
+        ' Example: Data2.Text "0050234514" gives Digit(1) "1" and shows "1445.235 MHz". When
+        ' Digit(1) is not "1", that digit is dropped and one more decimal digit, Digit(6), is shown
+        ' instead.
+        If Digit(1) = "1" Then
+            End2.Text = Digit(1) & Digit(0) & Digit(3) & Digit(2) & "." & Digit(5) & Digit(4) & Digit(7) & " MHz"
         Else
-            End2.Text = Val(0) & Val(3) & Val(2) & "." & Val(5) & Val(4) & Val(7) & Val(6) & " MHz"
+            End2.Text = Digit(0) & Digit(3) & Digit(2) & "." & Digit(5) & Digit(4) & Digit(7) & Digit(6) & " MHz"
         End If
     End Sub
     Private Sub テキスト表示()

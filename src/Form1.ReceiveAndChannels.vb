@@ -137,13 +137,13 @@ Partial Public Class Form1
 
     Private Sub ファイル内データ表示()
         Dim XS As String
-        Dim XZ As String
+        Dim filePath As String
 
         XS = FileName.Text
-        XZ = "data/" & XS
+        filePath = "data/" & XS
 
         ' The first pass only counts rows and fields; the array is sized from it.
-        Dim parser As New FileIO.TextFieldParser(XZ, System.Text.Encoding.GetEncoding("Shift_JIS"))
+        Dim parser As New FileIO.TextFieldParser(filePath, System.Text.Encoding.GetEncoding("Shift_JIS"))
         Try
             parser.SetDelimiters(",")
             Dim fields As String()
@@ -172,7 +172,7 @@ Partial Public Class Form1
             GyouS = 0
 
             ' The first parser is closed at end of data, so a new one reads from the top.
-            parser = New FileIO.TextFieldParser(XZ, System.Text.Encoding.GetEncoding("Shift_JIS"))
+            parser = New FileIO.TextFieldParser(filePath, System.Text.Encoding.GetEncoding("Shift_JIS"))
             parser.SetDelimiters(",")
             Dim Tdata As String
 
@@ -218,12 +218,12 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub ファイル内データ表示２()
         Dim XS As String
-        Dim XZ As String
+        Dim filePath As String
 
         XS = FileName.Text
-        XZ = "data/" & XS
+        filePath = "data/" & XS
 
-        Dim parser As New FileIO.TextFieldParser(XZ, System.Text.Encoding.GetEncoding("Shift_JIS"))
+        Dim parser As New FileIO.TextFieldParser(filePath, System.Text.Encoding.GetEncoding("Shift_JIS"))
         Try
             parser.SetDelimiters(",")
             Dim fields As String()
@@ -246,7 +246,7 @@ Partial Public Class Form1
 
             GyouS = 0
 
-            parser = New FileIO.TextFieldParser(XZ, System.Text.Encoding.GetEncoding("Shift_JIS"))
+            parser = New FileIO.TextFieldParser(filePath, System.Text.Encoding.GetEncoding("Shift_JIS"))
             parser.SetDelimiters(",")
             Dim Tdata As String
 
