@@ -134,10 +134,8 @@ Partial Public Class Form1
         音量変更()
     End Sub
     Private Sub sw3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles sw3.Click
-        Dim w As String
-        w = End1.Text
         ' Only "AM", "FM" and "WFM" send a frame. Any other End1 text sends nothing.
-        Select Case w
+        Select Case End1.Text
             Case "AM"
                 Lb_Henkan2.Text = "FEFE7EE00605FD"
                 文字列の送信２()
@@ -259,7 +257,7 @@ Partial Public Class Form1
         ' AppendText creates an empty file or leaves an existing one untouched. The relative
         ' "data" folder resolves against the current directory, not StartupPath, and must already
         ' exist.
-        Dim w1 As StreamWriter = File.AppendText("data" & "/" & fname & ".csv")
+        Dim w1 As StreamWriter = File.AppendText("data/" & fname & ".csv")
         'ファイルを閉じる
         w1.Close()
         'ファイル名表示
@@ -269,18 +267,14 @@ Partial Public Class Form1
     End Sub
 
     Private Sub Bt_name1D_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Bt_name1D.Click
-        Dim w2 As Integer
-        w2 = ListFile.SelectedIndex
-        If w2 = -1 Then
+        If ListFile.SelectedIndex = -1 Then
             MessageBox.Show("削除するファイルを指定して下さい", "エラー")
             Exit Sub
         Else
-            Dim fn1 As String
             ' The name is used as is, with no .csv added, unlike Bt_name1. File.Delete raises
             ' nothing when the file is absent.
-            fn1 = FileName.Text
             'ファイル削除
-            File.Delete("data" & "/" & fn1)
+            File.Delete("data/" & FileName.Text)
             '表示クリア
             ListData.Items.Clear()
             'ファイル名表示
@@ -305,15 +299,12 @@ Partial Public Class Form1
 #Region " FILE データ書き込み・削除 "
 
     Private Sub Bt_name2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Bt_name2.Click
-        Dim w3 As Integer
-        w3 = ListFile.SelectedIndex
-        If w3 = -1 Then
+        If ListFile.SelectedIndex = -1 Then
             MessageBox.Show("ファイルを指定して下さい", "エラー")
             Exit Sub
         End If
 
         Dim wd1 As String
-        Dim fn1 As String
         Dim path1 As String
         Dim enc1 As System.Text.Encoding
         '右詰にする
@@ -329,8 +320,7 @@ Partial Public Class Form1
         wd1 = wf1 & "," & wf2 & "," & Tx_name2c.Text
         ' FileName.Text is set by both ListFile and ListFile2 navigation. The row goes to
         ' whichever file was chosen last.
-        fn1 = FileName.Text
-        path1 = "data/" & fn1
+        path1 = "data/" & FileName.Text
 
         'エンコーディング（"Shift_JIS"でなくてもよい）
         enc1 = System.Text.Encoding.GetEncoding( _
@@ -358,10 +348,7 @@ Partial Public Class Form1
     Private Sub Bt_name2D_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Bt_name2D.Click
         Dim dw2 As Integer
         dw2 = ListData.SelectedIndex
-        Dim da1 As Integer
-        da1 = ListData.Items.Count
         Dim dpath1 As String
-        Dim dname1 As String
         Dim denc1 As System.Text.Encoding
         Dim swx1 As System.IO.StreamWriter
         Dim wdlis1 As String
@@ -370,8 +357,7 @@ Partial Public Class Form1
             MessageBox.Show("削除するデータがありません", "エラー")
             Exit Sub
         Else
-            dname1 = FileName.Text
-            dpath1 = "data/" & dname1
+            dpath1 = "data/" & FileName.Text
             'ファイル削除
             File.Delete(dpath1)
 
@@ -380,13 +366,12 @@ Partial Public Class Form1
             ' leaves an empty file rather than no file.
             swx1 = New System.IO.StreamWriter(dpath1, True, denc1)
 
-            ' DSP1 must hold one row per ListData item, in the same order, because da1 comes from
-            ' ListData and the text from DSP1. Row dw2 is skipped.
+            ' DSP1 must hold one row per ListData item, in the same order, because the row count
+            ' comes from ListData and the text from DSP1. Row dw2 is skipped.
             Try
-                For wdx = 0 To da1 - 1
+                For wdx = 0 To ListData.Items.Count - 1
                     If wdx = dw2 Then
                     Else
-                        wdlis1 = ""
                         wdlis1 = DSP1(wdx, 0) & "," & DSP1(wdx, 1) & "," & DSP1(wdx, 2)
                         swx1.WriteLine(wdlis1)
                     End If
@@ -448,11 +433,8 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub DataUP1()
         Dim w11 As Integer
-        Dim w12 As Integer
-        Dim n11 As String
         Dim n12 As String
         w11 = ListData.SelectedIndex
-        w12 = ListData.Items.Count
         If w11 = -1 Then
             Exit Sub
         Else
@@ -470,10 +452,9 @@ Partial Public Class Form1
                 Lb_Henkan2.Text = "FEFE7EE003FD"
                 文字列の送信２()
                 '名前表示
-                n11 = ListFile.Text
                 ' Replace removes every ".csv" in the name, not only the suffix, so "a.csv.csv"
                 ' shows as "a".
-                n12 = n11.Replace(".csv", "")
+                n12 = ListFile.Text.Replace(".csv", "")
                 Lb_N1.Text = n12
                 Lb_N2.Text = DSP1(w11, 2)
                 ' Joined with a full-width space.
@@ -487,9 +468,7 @@ Partial Public Class Form1
     Private Sub DataDOWN1()
         Dim w11 As Integer
         Dim w12 As Integer
-        Dim n11 As String
         Dim n12 As String
-        Dim n13 As String
         Dim n14 As String
         w11 = ListData.SelectedIndex
         ' Implicit conversion of the Lb_DataCount text. Forward stepping stops only at index
@@ -509,8 +488,7 @@ Partial Public Class Form1
                 Lb_Henkan2.Text = "FEFE7EE003FD"
                 文字列の送信２()
                 '名前表示
-                n11 = ListFile.Text
-                n12 = n11.Replace(".csv", "")
+                n12 = ListFile.Text.Replace(".csv", "")
                 Lb_N1.Text = n12
                 Lb_N2.Text = DSP1(w11, 2)
                 Tx_P03.Text = n12 & "　" & DSP1(w11, 2)
@@ -529,8 +507,7 @@ Partial Public Class Form1
                 Lb_Henkan2.Text = "FEFE7EE003FD"
                 文字列の送信２()
                 '名前表示
-                n13 = ListFile.Text
-                n14 = n13.Replace(".csv", "")
+                n14 = ListFile.Text.Replace(".csv", "")
                 Lb_N1.Text = n14
                 Lb_N2.Text = DSP1(w11, 2)
                 Tx_P03.Text = n14 & "　" & DSP1(w11, 2)
@@ -544,16 +521,13 @@ Partial Public Class Form1
     Private Sub ListDOWN1()
         Dim w11 As Integer
         Dim w12 As Integer
-        Dim na1 As String
-        Dim na2 As String
         w11 = ListFile.SelectedIndex
         w12 = ListFile.Items.Count
         If w11 = -1 Then
             If ListFile.Items.Count > 0 Then
                 w11 = 0
                 ListFile.SelectedIndex = w11
-                na1 = ListFile.Text
-                FileName.Text = na1
+                FileName.Text = ListFile.Text
                 'ファイル内データ表示クリア
                 ListData.Items.Clear()
                 'ファイル内データ表示
@@ -565,8 +539,7 @@ Partial Public Class Form1
             If w11 = w12 Then
             Else
                 ListFile.SelectedIndex = w11
-                na2 = ListFile.Text
-                FileName.Text = na2
+                FileName.Text = ListFile.Text
                 'ファイル内データ表示クリア
                 ListData.Items.Clear()
                 'ファイル内データ表示
@@ -580,10 +553,7 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub ListUP1()
         Dim w11 As Integer
-        Dim w12 As Integer
-        Dim na1 As String
         w11 = ListFile.SelectedIndex
-        w12 = ListFile.Items.Count
         If w11 = -1 Then
             Exit Sub
         Else
@@ -591,8 +561,7 @@ Partial Public Class Form1
             If w11 = -1 Then
             Else
                 ListFile.SelectedIndex = w11
-                na1 = ListFile.Text
-                FileName.Text = na1
+                FileName.Text = ListFile.Text
                 'ファイル内データ表示クリア
                 ListData.Items.Clear()
                 'ファイル内データ表示
@@ -624,11 +593,8 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub DataUP2()
         Dim w11 As Integer
-        Dim w12 As Integer
-        Dim n11 As String
         Dim n12 As String
         w11 = ListData2.SelectedIndex
-        w12 = ListData2.Items.Count
         If w11 = -1 Then
             Exit Sub
         Else
@@ -645,8 +611,7 @@ Partial Public Class Form1
                 Lb_Henkan2.Text = "FEFE7EE003FD"
                 文字列の送信２()
                 '名前表示
-                n11 = ListFile2.Text
-                n12 = n11.Replace(".csv", "")
+                n12 = ListFile2.Text.Replace(".csv", "")
                 Lb_N1.Text = n12
                 Lb_N2.Text = DSP2(w11, 2)
                 Tx_P03.Text = n12 & "　" & DSP2(w11, 2)
@@ -656,9 +621,7 @@ Partial Public Class Form1
     Private Sub DataDOWN2()
         Dim w11 As Integer
         Dim w12 As Integer
-        Dim n11 As String
         Dim n12 As String
-        Dim n13 As String
         Dim n14 As String
         w11 = ListData2.SelectedIndex
         ' Same bound rule as DataDOWN1, against Lb_DataCount2.
@@ -676,8 +639,7 @@ Partial Public Class Form1
                 Lb_Henkan2.Text = "FEFE7EE003FD"
                 文字列の送信２()
                 '名前表示
-                n11 = ListFile2.Text
-                n12 = n11.Replace(".csv", "")
+                n12 = ListFile2.Text.Replace(".csv", "")
                 Lb_N1.Text = n12
                 Lb_N2.Text = DSP2(w11, 2)
                 Tx_P03.Text = n12 & "　" & DSP2(w11, 2)
@@ -696,8 +658,7 @@ Partial Public Class Form1
                 Lb_Henkan2.Text = "FEFE7EE003FD"
                 文字列の送信２()
                 '名前表示
-                n13 = ListFile2.Text
-                n14 = n13.Replace(".csv", "")
+                n14 = ListFile2.Text.Replace(".csv", "")
                 Lb_N1.Text = n14
                 Lb_N2.Text = DSP2(w11, 2)
                 Tx_P03.Text = n14 & "　" & DSP2(w11, 2)
@@ -707,18 +668,15 @@ Partial Public Class Form1
     Private Sub ListDOWN2()
         Dim w11 As Integer
         Dim w12 As Integer
-        Dim na1 As String
-        Dim na2 As String
         w11 = ListFile2.SelectedIndex
         w12 = ListFile2.Items.Count
         If w11 = -1 Then
             If ListFile2.Items.Count > 0 Then
                 w11 = 0
                 ListFile2.SelectedIndex = w11
-                na1 = ListFile2.Text
                 ' FileName is shared with panel 1, so picking a file here also changes the file
                 ' that the add and delete buttons write to.
-                FileName.Text = na1
+                FileName.Text = ListFile2.Text
                 'ファイル内データ表示クリア
                 ListData2.Items.Clear()
                 'ファイル内データ表示
@@ -730,8 +688,7 @@ Partial Public Class Form1
             If w11 = w12 Then
             Else
                 ListFile2.SelectedIndex = w11
-                na2 = ListFile2.Text
-                FileName.Text = na2
+                FileName.Text = ListFile2.Text
                 'ファイル内データ表示クリア
                 ListData2.Items.Clear()
                 'ファイル内データ表示
@@ -742,10 +699,7 @@ Partial Public Class Form1
     End Sub
     Private Sub ListUP2()
         Dim w11 As Integer
-        Dim w12 As Integer
-        Dim na1 As String
         w11 = ListFile2.SelectedIndex
-        w12 = ListFile2.Items.Count
         If w11 = -1 Then
             Exit Sub
         Else
@@ -753,8 +707,7 @@ Partial Public Class Form1
             If w11 = -1 Then
             Else
                 ListFile2.SelectedIndex = w11
-                na1 = ListFile2.Text
-                FileName.Text = na1
+                FileName.Text = ListFile2.Text
                 'ファイル内データ表示クリア
                 ListData2.Items.Clear()
                 'ファイル内データ表示

@@ -189,11 +189,9 @@ Partial Public Class Form1
         Dim i As Integer = 0
 
         For j As Integer = 0 To byteLength - 1
-            Dim tmp_str As String = str.Substring(i, 2)
             ' A pair that is not hex throws here, outside the Try, so the exception reaches the
             ' caller.
-            Dim tmp_byte As Byte = CType(Convert.ToInt32(tmp_str, 16), Byte)
-            arr(j) = tmp_byte
+            arr(j) = Convert.ToByte(str.Substring(i, 2), 16)
             i = i + 2
         Next
 
@@ -202,9 +200,7 @@ Partial Public Class Form1
             ' Parity is set to None before every write, matching the setting made when the port is
             ' opened.
             SerialPort1.Parity = Parity.None
-            Dim offset As Integer = 0
-            Dim count As Integer = arr.Length
-            SerialPort1.Write(arr, offset, count)
+            SerialPort1.Write(arr, 0, arr.Length)
         Catch err As Exception
             MessageBox.Show(err.Message, "エラー")
         End Try
@@ -224,18 +220,14 @@ Partial Public Class Form1
         Dim i As Integer = 0
 
         For j As Integer = 0 To byteLength - 1
-            Dim tmp_str As String = str.Substring(i, 2)
-            Dim tmp_byte As Byte = CType(Convert.ToInt32(tmp_str, 16), Byte)
-            arr(j) = tmp_byte
+            arr(j) = Convert.ToByte(str.Substring(i, 2), 16)
             i = i + 2
         Next
 
         'バイト配列に格納されているデータの送信
         Try
             SerialPort1.Parity = Parity.None
-            Dim offset As Integer = 0
-            Dim count As Integer = arr.Length
-            SerialPort1.Write(arr, offset, count)
+            SerialPort1.Write(arr, 0, arr.Length)
         Catch err As Exception
             MessageBox.Show(err.Message, "エラー")
         End Try
@@ -295,14 +287,9 @@ Partial Public Class Form1
         End If
     End Sub
     Private Sub テキスト表示()
-        Dim Tx(4) As String                                            'TEXT1、２の数
-        Tx(1) = End1.Text
-        Tx(2) = End2.Text
-        Tx(3) = End3.Text
-        Tx(4) = Tx(3)
-        Tx_P01.Text = Tx(1)
-        Tx_P02.Text = Tx(2)
-        Tx_P04.Text = Tx(4)
+        Tx_P01.Text = End1.Text
+        Tx_P02.Text = End2.Text
+        Tx_P04.Text = End3.Text
     End Sub
 
 End Class

@@ -18,10 +18,6 @@ Partial Public Class Form1
 
         Dim B1 As Byte
         Dim M1 As String
-        Dim M2 As String
-        Dim M3 As String
-        Dim M4 As String
-        Dim M5 As String
 
         If Flag1.Text = "1" Then
             Data1.Text = ""
@@ -36,9 +32,7 @@ Partial Public Class Form1
         ' Hex gives "A" for 10, so padding keeps two characters per byte and lets the fixed
         ' strings below line up.
         M1 = M1.PadLeft(2, "0"c)
-        M2 = Data1.Text
-        M2 = M2 & M1
-        Data1.Text = M2
+        Data1.Text = Data1.Text & M1
 
         ' Each header is compared against the whole of Data1 after every byte, so a frame only
         ' matches when it starts right after a reset. Anything else keeps accumulating until the
@@ -70,9 +64,7 @@ Partial Public Class Form1
                 Lb_Henkan2.Text = "FEFE7EE004FD"
                 文字列の送信２()
             Else
-                M3 = Data2.Text
-                M3 = M3 & M1
-                Data2.Text = M3
+                Data2.Text = Data2.Text & M1
             End If
         ElseIf Flag2.Text = "2" Then
             ' Data2 is tested before the current byte is appended, so the mode shows when the byte
@@ -85,9 +77,7 @@ Partial Public Class Form1
             ElseIf Data2.Text = "0601" Then
                 End1.Text = "WFM"
             Else
-                M4 = Data2.Text
-                M4 = M4 & M1
-                Data2.Text = M4
+                Data2.Text = Data2.Text & M1
             End If
             If M1 = "FD" Then
                 テキスト表示()
@@ -99,9 +89,7 @@ Partial Public Class Form1
                 音量表示()
                 テキスト表示()
             Else
-                M5 = Data2.Text
-                M5 = M5 & M1
-                Data2.Text = M5
+                Data2.Text = Data2.Text & M1
             End If
         ElseIf Flag2.Text = "4" Then
             If M1 = "FD" Then
@@ -136,11 +124,9 @@ Partial Public Class Form1
     End Sub
 
     Private Sub ファイル内データ表示()
-        Dim XS As String
         Dim filePath As String
 
-        XS = FileName.Text
-        filePath = "data/" & XS
+        filePath = "data/" & FileName.Text
 
         ' The first pass only counts rows and fields; the array is sized from it.
         Dim parser As New FileIO.TextFieldParser(filePath, System.Text.Encoding.GetEncoding("Shift_JIS"))
@@ -217,11 +203,9 @@ Partial Public Class Form1
     ''' Fills DSP2, ListData2 and Lb_DataCount2 under the same rules as the first loader.
     ''' </summary>
     Private Sub ファイル内データ表示２()
-        Dim XS As String
         Dim filePath As String
 
-        XS = FileName.Text
-        filePath = "data/" & XS
+        filePath = "data/" & FileName.Text
 
         Dim parser As New FileIO.TextFieldParser(filePath, System.Text.Encoding.GetEncoding("Shift_JIS"))
         Try
@@ -283,13 +267,11 @@ Partial Public Class Form1
     Private Sub ListFile_MouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ListFile.MouseClick
 
         Dim index As Integer = Me.ListFile.SelectedIndex
-        Dim TS As String
 
         If index = -1 Then Exit Sub
 
-        TS = ListFile.Text
         ' FileName.Text is the loader's input and is shared with the second file list.
-        FileName.Text = TS
+        FileName.Text = ListFile.Text
         ' The loader only appends, so the list is cleared first to keep its indexes aligned with
         ' DSP1.
         ListData.Items.Clear()
@@ -300,7 +282,6 @@ Partial Public Class Form1
 
     Private Sub ListData_MouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ListData.MouseClick
         Dim index As Integer = Me.ListData.SelectedIndex
-        Dim TS As String
         Dim TS2 As String
 
         If index = -1 Then Exit Sub
@@ -314,9 +295,8 @@ Partial Public Class Form1
         Lb_Henkan2.Text = "FEFE7EE003FD"
         文字列の送信２()
 
-        TS = ListFile.Text
         ' Replace removes every ".csv" occurrence and is case-sensitive, so ".CSV" stays.
-        TS2 = TS.Replace(".csv", "")
+        TS2 = ListFile.Text.Replace(".csv", "")
         Lb_N1.Text = TS2
         Lb_N2.Text = DSP1(index, 2)
 
@@ -325,12 +305,10 @@ Partial Public Class Form1
 
     Private Sub ListFile2_MouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ListFile2.MouseClick
         Dim index As Integer = Me.ListFile2.SelectedIndex
-        Dim TS As String
 
         If index = -1 Then Exit Sub
 
-        TS = ListFile2.Text
-        FileName.Text = TS
+        FileName.Text = ListFile2.Text
         ' The loader only appends, so the list is cleared first to keep its indexes aligned with
         ' DSP2.
         ListData2.Items.Clear()
@@ -341,7 +319,6 @@ Partial Public Class Form1
 
     Private Sub ListData2_MouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ListData2.MouseClick
         Dim index As Integer = Me.ListData2.SelectedIndex
-        Dim TS As String
         Dim TS2 As String
 
         If index = -1 Then Exit Sub
@@ -354,8 +331,7 @@ Partial Public Class Form1
         Lb_Henkan2.Text = "FEFE7EE003FD"
         文字列の送信２()
 
-        TS = ListFile2.Text
-        TS2 = TS.Replace(".csv", "")
+        TS2 = ListFile2.Text.Replace(".csv", "")
         Lb_N1.Text = TS2
         Lb_N2.Text = DSP2(index, 2)
 
